@@ -168,7 +168,7 @@ Public Class PDFDefender
             For i As Integer = 0 To filelist.Count - 1
                 No_Of_PDFPages = 0
                 If IsRestricted(filelist(i).ToString) = False Then
-                    splittedFilePath = filelist(i).Split("\")
+                    splittedFilePath = filelist(i).Split(IO.Path.DirectorySeparatorChar)
                     ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
                     'first time read the Masterlist
                     If MasterList.Count = 0 Then
@@ -1108,7 +1108,7 @@ Public Class PDFDefender
                     ' Only the file name of outputPdf is kept and joined to the chosen folder. For
                     ' example, "C:\in\a_Restricted.pdf" with folder "D:\out" gives
                     ' "D:\out\a_Restricted.pdf".
-                    Dim seperator() As String = outputPdf.Split("\")
+                    Dim seperator() As String = outputPdf.Split(IO.Path.DirectorySeparatorChar)
                     sResult = Me.txtFileSaveLocation.Text.Trim & "\" & seperator(seperator.Length - 1).ToString.Trim
                     Me.FileContainerView.Rows(RowIndex).Cells("Filepath").Value = sResult
 
@@ -1302,10 +1302,10 @@ Public Class PDFDefender
                     ' the row is marked Error.
                     newData = Nothing
                     Try
-                        ' The path is lowercased and trimmed before use. The same lowercased form
+                        ' The path is trimmed before use. The same trimmed form
                         ' is what SetSecurityPasswords restores into the FilePath cell if it
                         ' fails.
-                        newData = AddWatermarkText_AlternatePage(FileContainerView.Rows(i).Cells("FilePath").Value.ToString.ToLower.Trim, "Braribex", Nothing, 150.0F, 0.3F, 45.0F)
+                        newData = AddWatermarkText_AlternatePage(FileContainerView.Rows(i).Cells("FilePath").Value.ToString.Trim, "Braribex", Nothing, 150.0F, 0.3F, 45.0F)
 
                     Catch ex As Exception
                     Finally
@@ -1349,7 +1349,7 @@ Public Class PDFDefender
 
                         Try
                             IndexPosition = i
-                            SetSecurityPasswords(newData, sOutputFilepath, OpenPwd, OwnerPwd, IndexPosition, FileContainerView.Rows(i).Cells("FilePath").Value.ToString.ToLower.Trim)
+                            SetSecurityPasswords(newData, sOutputFilepath, OpenPwd, OwnerPwd, IndexPosition, FileContainerView.Rows(i).Cells("FilePath").Value.ToString.Trim)
 
                             FileContainerView.Rows(i).Cells("Status").Value = statusLocked
                             'Apply RowStyling
