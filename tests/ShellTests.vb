@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' What the window hands to the desktop: a listed file, the web addresses, and Exit.
 ''' </summary>

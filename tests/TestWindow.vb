@@ -1,5 +1,3 @@
-Imports System.Reflection
-Imports System.Text
 Imports iTextSharp.text
 Imports iTextSharp.text.pdf
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The window's jobs before Defend: start, import, delete, clear, password options, stats, About.
 ''' </summary>
