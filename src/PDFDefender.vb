@@ -1364,8 +1364,14 @@ Public Class PDFDefender
                             ApplyError_RedRowStyle(i)
 
                             ' Any partly written output file is removed so a failed row leaves no
-                            ' half-encrypted file behind.
-                            deleteFile(sOutputFilepath)
+                            ' half-encrypted file behind. In Select Folder mode it was written in the
+                            ' chosen folder, under the join SetSecurityPasswords makes.
+                            If OptSameSaveLocation.Checked Then
+                                deleteFile(sOutputFilepath)
+                            Else
+                                Dim seperator() As String = sOutputFilepath.Split(IO.Path.DirectorySeparatorChar)
+                                deleteFile(Me.txtFileSaveLocation.Text.Trim & "\" & seperator(seperator.Length - 1).ToString.Trim)
+                            End If
                         End Try
 
 

@@ -73,20 +73,34 @@ Public Class DefendTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Picks Select Folder and answers its folder dialog with the given folder.
+    ''' </summary>
+    Private Shared Sub ChooseFolder(ByVal window As PDFDefender, ByVal target As String)
+        Dim folderDialog As FolderBrowserDialog = CType(GetType(PDFDefender).GetField("sfolderd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(window), FolderBrowserDialog)
+        folderDialog.SelectedPath = target
+        Answering(DialogResult.OK, Sub() window.OptNewSaveLocation.Checked = True)
+    End Sub
+
     <Fact>
     Public Sub DefendPDF_FailingRowTurnsErrorAndLeavesNoFile()
-        Dim folder As String = NewFolder()
-        Dim source As String = MakePdf(Path.Combine(folder, "Gone.pdf"), 1)
-        Using window As PDFDefender = WindowWith(source, "open", Nothing)
-            File.WriteAllText(source, "no longer a pdf")
-            Answering(DialogResult.OK, Sub() window.BtnDefendPDF.PerformClick())
+        For Each selectFolder As Boolean In {False, True}
+            Dim folder As String = NewFolder()
+            Dim target As String = NewFolder()
+            Dim source As String = MakePdf(Path.Combine(folder, "Gone.pdf"), 1)
+            Using window As PDFDefender = WindowWith(source, "open", Nothing)
+                If selectFolder Then ChooseFolder(window, target)
+                File.WriteAllText(source, "no longer a pdf")
+                Answering(DialogResult.OK, Sub() window.BtnDefendPDF.PerformClick())
 
-            Assert.StartsWith("Error :", CStr(window.FileContainerView.Rows(0).Cells("Status").Value))
-            Assert.Equal(Drawing.Color.Red, window.FileContainerView.Rows(0).DefaultCellStyle.ForeColor)
-            Assert.Equal(source, window.FileContainerView.Rows(0).Cells("FilePath").Value)
-            Assert.Equal("1", window.LinkErrorPDF.Text)
-            Assert.Equal({source}, Directory.GetFiles(folder))
-        End Using
+                Assert.StartsWith("Error :", CStr(window.FileContainerView.Rows(0).Cells("Status").Value))
+                Assert.Equal(Drawing.Color.Red, window.FileContainerView.Rows(0).DefaultCellStyle.ForeColor)
+                Assert.Equal(source, window.FileContainerView.Rows(0).Cells("FilePath").Value)
+                Assert.Equal("1", window.LinkErrorPDF.Text)
+                Assert.Equal({source}, Directory.GetFiles(folder))
+                Assert.Empty(Directory.GetFiles(target))
+            End Using
+        Next
     End Sub
 
     <Fact>
@@ -159,9 +173,7 @@ Public Class DefendTests
             Answering(DialogResult.Cancel, Sub() window.OptNewSaveLocation.Checked = True)
             Assert.True(window.OptSameSaveLocation.Checked)
             Assert.Equal("", window.txtFileSaveLocation.Text)
-            Dim folderDialog As FolderBrowserDialog = CType(GetType(PDFDefender).GetField("sfolderd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(window), FolderBrowserDialog)
-            folderDialog.SelectedPath = target
-            Answering(DialogResult.OK, Sub() window.OptNewSaveLocation.Checked = True)
+            ChooseFolder(window, target)
             Assert.Equal(target, window.txtFileSaveLocation.Text)
             Dim written As String = Defend(window)
             Assert.Equal(Path.Combine(target, "Report_Restricted.pdf"), Path.GetFullPath(written))

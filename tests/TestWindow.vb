@@ -24,16 +24,18 @@ Friend Module TestWindow
     ''' </summary>
     Friend Function MakePdf(ByVal filePath As String, ByVal pages As Integer, Optional ByVal userPassword As String = Nothing, Optional ByVal ownerPassword As String = Nothing) As String
         Dim doc As New Document(PageSize.LETTER)
-        Dim writer As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(filePath, FileMode.Create))
-        If userPassword IsNot Nothing OrElse ownerPassword IsNot Nothing Then
-            writer.SetEncryption(Bytes(userPassword), Bytes(ownerPassword), PdfWriter.ALLOW_PRINTING, PdfWriter.STANDARD_ENCRYPTION_128)
-        End If
-        doc.Open()
-        For i As Integer = 1 To pages
-            doc.NewPage()
-            doc.Add(New Paragraph("Page " & i))
-        Next
-        doc.Close()
+        Using stream As New FileStream(filePath, FileMode.Create)
+            Dim writer As PdfWriter = PdfWriter.GetInstance(doc, stream)
+            If userPassword IsNot Nothing OrElse ownerPassword IsNot Nothing Then
+                writer.SetEncryption(Bytes(userPassword), Bytes(ownerPassword), PdfWriter.ALLOW_PRINTING, PdfWriter.STANDARD_ENCRYPTION_128)
+            End If
+            doc.Open()
+            For i As Integer = 1 To pages
+                doc.NewPage()
+                doc.Add(New Paragraph("Page " & i))
+            Next
+            doc.Close()
+        End Using
         Return filePath
     End Function
 
