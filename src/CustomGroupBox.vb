@@ -19,7 +19,7 @@ Public Class CustomGroupBox
         Dim strSize As Size = TextRenderer.MeasureText(Me.Text, Me.Font)
 
         ' Draw the border
-        Dim rect As Rectangle = e.ClipRectangle
+        Dim rect As Rectangle = Me.ClientRectangle
 
 
         ' Moves the top edge down half the caption height so it runs through the text; a 16 px
@@ -29,14 +29,16 @@ Public Class CustomGroupBox
         ControlPaint.DrawBorder(e.Graphics, rect, _borderColor, ButtonBorderStyle.Solid)
 
         ' Cut out space for the Text and draw it
-        Dim textRect As Rectangle = e.ClipRectangle
+        Dim textRect As Rectangle = Me.ClientRectangle
 
         textRect.X += 6
         textRect.Width = strSize.Width
         textRect.Height = strSize.Height
         ' Erases the border behind the caption before the text is drawn.
-        e.Graphics.FillRectangle(New SolidBrush(Me.BackColor), textRect)
-        e.Graphics.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), textRect)
+        Using backBrush As New SolidBrush(Me.BackColor), foreBrush As New SolidBrush(Me.ForeColor)
+            e.Graphics.FillRectangle(backBrush, textRect)
+            e.Graphics.DrawString(Me.Text, Me.Font, foreBrush, textRect)
+        End Using
     End Sub
 
 End Class

@@ -739,12 +739,14 @@ Public Class PDFDefender
         Dim DirectoryContent As PdfContentByte = Nothing
         Dim Pagerect As Rectangle = Nothing
         Dim totalNoOfOriginalPages As Integer = 0
+        Dim outputStream As IO.FileStream = Nothing
 
         Try
             reader = New PdfReader(sourceFile)
             ' Page 1's size is used for every page.
             Pagerect = reader.GetPageSizeWithRotation(1)
-            stamper = New PdfStamper(reader, New IO.FileStream(outputFile, IO.FileMode.Create))
+            outputStream = New IO.FileStream(outputFile, IO.FileMode.Create)
+            stamper = New PdfStamper(reader, outputStream)
             watermark = Image.GetInstance(watermarkImage)
             Dim X As Single
             Dim Y As Single
@@ -777,6 +779,9 @@ Public Class PDFDefender
             reader.Close()
 
         Catch ex As Exception
+            ' The output file and the source are released before the error goes on.
+            If outputStream IsNot Nothing Then outputStream.Close()
+            If reader IsNot Nothing Then reader.Close()
             Throw ex
         End Try
     End Sub
@@ -943,6 +948,7 @@ Public Class PDFDefender
         Dim cb As PdfContentByte = Nothing
         Dim page As PdfImportedPage = Nothing
         Dim rotation As Integer = 0
+        Dim outputStream As IO.FileStream = Nothing
 
         Dim Font8 As Font = FontFactory.GetFont("Helvetica", 12, Font.BOLD, BaseColor.BLUE)
 
@@ -963,7 +969,8 @@ Public Class PDFDefender
                 ' Create the PdfWriter for the OutputPath with the new document.
                 ' Create it even before opening the document so everything is
                 ' initialized and ready to be used.
-                writer = PdfWriter.GetInstance(doc, New IO.FileStream(outputPath, IO.FileMode.Create))
+                outputStream = New IO.FileStream(outputPath, IO.FileMode.Create)
+                writer = PdfWriter.GetInstance(doc, outputStream)
 
                 ' Add metadata to the PDF. I consider this a bare minimum for
                 ' a report made with any library or by hand.
@@ -1014,7 +1021,9 @@ Public Class PDFDefender
                     countPages += 1
 
                     If countPages < countFiles Then
-                        ' Read the next document in line.
+                        ' Read the next document in line, once the writer is done with this one.
+                        writer.FreeReader(currentReader)
+                        currentReader.Close()
                         currentFilename = pdfFiles(countPages)
                         currentReader = New PdfReader(currentFilename)
                         currentPageCount = currentReader.NumberOfPages
@@ -1023,10 +1032,14 @@ Public Class PDFDefender
 
                 ' Clean up and return the output.
                 doc.Close()
+                currentReader.Close()
                 retFlag = True
 
             End If
         Catch ex As Exception
+            ' The output file and the last source are released before the error goes on.
+            If outputStream IsNot Nothing Then outputStream.Close()
+            If currentReader IsNot Nothing Then currentReader.Close()
             Throw New Exception(ex.Message)
         End Try
         Return retFlag
@@ -1038,17 +1051,18 @@ Public Class PDFDefender
         ' Buffer for intermediate stream
         Dim memStream As New IO.MemoryStream
         Dim stamper As PdfStamper
+        Dim pdfOutputStream As IO.FileStream = Nothing
         Try
 
             ' Initialize PDF reader
             Dim pdfReader As New PdfReader(sInFile)
 
             ' output file
-            Dim pdfOutputStream As New System.IO.FileStream(sOutFile, IO.FileMode.Create, IO.FileAccess.Write)
+            pdfOutputStream = New System.IO.FileStream(sOutFile, IO.FileMode.Create, IO.FileAccess.Write)
 
             ' Initialize PDF stamper
-            ' via intermediate stream
-            stamper = New PdfStamper(pdfReader, memStream)
+            ' writing to the output file
+            stamper = New PdfStamper(pdfReader, pdfOutputStream)
 
             stamper.SetEncryption(True, PWD, PWD, 2052)
             stamper.Close()
@@ -1063,6 +1077,9 @@ Public Class PDFDefender
             Try
                 If Not IsNothing(stamper) Then
                     stamper.Close()
+                End If
+                If pdfOutputStream IsNot Nothing Then
+                    pdfOutputStream.Close()
                 End If
 
             Catch ex As Exception
@@ -1083,21 +1100,23 @@ Public Class PDFDefender
 
         Try
 
+            ' Passwords take the bytes readers make of them: UTF-8 for 256-bit AES, Latin-1
+            ' (PDFDocEncoding's letters) for the older levels, so an accented letter is kept.
+            Dim passwordEncoding As Encoding = If(opt256AES.Checked, Encoding.UTF8, Encoding.GetEncoding("ISO-8859-1"))
             Dim newUserPass As Byte() = Nothing
             If Not userPassword Is Nothing Then
-                ' Encoding.ASCII turns every non-ASCII character into "?". A password containing
-                ' such characters therefore protects the file with the "?" form.
-                newUserPass = Encoding.ASCII.GetBytes(userPassword)
+                newUserPass = passwordEncoding.GetBytes(userPassword)
             End If
             Dim newOwnerPass As Byte() = Nothing
             If Not ownerPassword Is Nothing Then
-                newOwnerPass = Encoding.ASCII.GetBytes(ownerPassword)
+                newOwnerPass = passwordEncoding.GetBytes(ownerPassword)
             End If
 
-            Dim sResult As String = String.Empty
+            Dim sResult As String = outputPdf.Trim
 
-            ' When a row is given, its FilePath cell is switched to the output path before the
-            ' file is written. The Catch below puts the original path back if anything fails.
+            ' Without a row (-1) the file is written to outputPdf. When a row is given, its
+            ' FilePath cell is switched to the output path before the file is written. The Catch
+            ' below puts the original path back if anything fails.
             If RowIndex <> -1 Then
 
                 If Me.OptSameSaveLocation.Checked Then
@@ -1205,8 +1224,9 @@ Public Class PDFDefender
             stamper.SetEncryption(newUserPass, newOwnerPass, (Not permissions) Or disabledPermission, encrLevel)
 
         Catch ex As Exception
-            ' This relies on RowIndex being a real row.
-            Me.FileContainerView.Rows(RowIndex).Cells("Filepath").Value = InputFileName.Trim
+            If RowIndex <> -1 Then
+                Me.FileContainerView.Rows(RowIndex).Cells("Filepath").Value = InputFileName.Trim
+            End If
             Throw ex
         Finally
             ' Closing the stamper is what writes the encrypted file. It has to happen before fos
@@ -1297,10 +1317,10 @@ Public Class PDFDefender
                 ' already marked Error are skipped on later runs.
                 If FileContainerView.Rows(i).Cells("Status").Value.ToString.ToLower.Trim = statusUnLocked.ToLower.Trim Then
                     Dim newData As New IO.MemoryStream
-                    ' newData starts as Nothing. If watermarking throws, the exception is
-                    ' swallowed here and newData stays Nothing, so SetSecurityPasswords fails and
-                    ' the row is marked Error.
+                    ' newData starts as Nothing. If watermarking throws, the exception is kept
+                    ' and thrown again below, so the row is marked Error with its message.
                     newData = Nothing
+                    Dim watermarkError As Exception = Nothing
                     Try
                         ' The path is trimmed before use. The same trimmed form
                         ' is what SetSecurityPasswords restores into the FilePath cell if it
@@ -1308,6 +1328,7 @@ Public Class PDFDefender
                         newData = AddWatermarkText_AlternatePage(FileContainerView.Rows(i).Cells("FilePath").Value.ToString.Trim, "Braribex", Nothing, 150.0F, 0.3F, 45.0F)
 
                     Catch ex As Exception
+                        watermarkError = ex
                     Finally
 
                         Dim sOutputFilepath As String = FileContainerView.Rows(i).Cells("FilePath").Value.ToString
@@ -1349,6 +1370,7 @@ Public Class PDFDefender
 
                         Try
                             IndexPosition = i
+                            If watermarkError IsNot Nothing Then Throw watermarkError
                             SetSecurityPasswords(newData, sOutputFilepath, OpenPwd, OwnerPwd, IndexPosition, FileContainerView.Rows(i).Cells("FilePath").Value.ToString.Trim)
 
                             FileContainerView.Rows(i).Cells("Status").Value = statusLocked

@@ -117,6 +117,15 @@ Public Class DefendTests
             Assert.True(reader.IsEncrypted)
             Assert.False(reader.IsOpenedWithFullPermissions)
         End Using
+        Dim accented As String = "p" & ChrW(228) & "sswort"
+        Using window As PDFDefender = WindowWith(MakePdf(Path.Combine(folder, "c.pdf"), 1), accented, Nothing)
+            Dim written As String = Defend(window)
+            Assert.Throws(Of BadPasswordException)(Function() New PdfReader(written, Bytes("p?sswort")))
+            Assert.Equal(1, New PdfReader(written, Encoding.GetEncoding("ISO-8859-1").GetBytes(accented)).NumberOfPages)
+            Dim signed As String = Path.Combine(folder, "signed.pdf")
+            Assert.True(window.SignPdf(Path.Combine(folder, "c.pdf"), signed, "sign"))
+            Assert.True(New PdfReader(signed, Bytes("sign")).IsOpenedWithFullPermissions)
+        End Using
     End Sub
 
     <Fact>

@@ -28,6 +28,14 @@ Public Class WindowTests
             Assert.True(window.opt128AES.Checked)
             Assert.Equal("_Restricted", window.txtSuffix.Text)
             Assert.True(window.OptSameSaveLocation.Checked)
+
+            ' A repaint of part of a box draws nothing inside that part, only the box's own edges.
+            Using picture As New Drawing.Bitmap(window.GrpFileContainer.Width, window.GrpFileContainer.Height), canvas As Drawing.Graphics = Drawing.Graphics.FromImage(picture)
+                canvas.Clear(Drawing.Color.White)
+                GetType(CustomGroupBox).GetMethod("OnPaint", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(window.GrpFileContainer, {New PaintEventArgs(canvas, New Drawing.Rectangle(20, 40, 60, 30))})
+                Assert.True(Enumerable.Range(20, 60).All(Function(x) Enumerable.Range(40, 30).All(Function(y) picture.GetPixel(x, y).ToArgb() = Drawing.Color.White.ToArgb())))
+                Assert.Equal(window.GrpFileContainer.BorderColor.ToArgb(), picture.GetPixel(0, 60).ToArgb())
+            End Using
         End Using
     End Sub
 
