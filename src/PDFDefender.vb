@@ -204,13 +204,13 @@ Public Class PDFDefender
             MasterList.AddRange(TempFilteredUnLockedFilesList)
 
             'Create a new object from above master list items
-            Dim DisplayStr As New List(Of PDFCollection)
+            Dim displayList As New List(Of PDFCollection)
             'store filtered list items to the new object.
-            DisplayStr.AddRange(MasterList)
+            displayList.AddRange(MasterList)
 
             'Bind objects directly to container. 
-            FileContainerView.DataSource = DisplayStr
-            ' The grid is bound to DisplayStr, a new list copied from MasterList. Columns bind
+            FileContainerView.DataSource = displayList
+            ' The grid is bound to displayList, a new list copied from MasterList. Columns bind
             ' through DataPropertyName "Status", "Name", "Pages" and "FilePath", so PDFCollection
             ' must expose those names.
             FileContainerView.AutoGenerateColumns = False
@@ -218,7 +218,7 @@ Public Class PDFDefender
 
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             'Finally apply RowStyling
-            If DisplayStr.Count > 0 Then Apply_RowStyle()
+            If displayList.Count > 0 Then Apply_RowStyle()
 
 
             If Not (splittedFilePath) Is Nothing Then
@@ -263,10 +263,10 @@ Public Class PDFDefender
 
             ' Every file is taken, whatever its extension. Non-PDF files are rejected later by
             ' IsRestricted.
-            Dim FoldersList As String() = System.IO.Directory.GetFiles(Foldername)
+            Dim FilesList As String() = System.IO.Directory.GetFiles(Foldername)
 
-            For i As Integer = 0 To FoldersList.Length - 1
-                filelist.Add(FoldersList(i).ToString())
+            For i As Integer = 0 To FilesList.Length - 1
+                filelist.Add(FilesList(i).ToString())
             Next
 
             ' Subfolders are walked recursively, so a whole tree is imported. A failure anywhere
@@ -693,8 +693,8 @@ Public Class PDFDefender
                 ' Column 0 is the OpenFile button column. Reordering the grid columns changes
                 ' which click opens the file.
                 Case 0
-                    If System.IO.File.Exists(Me.FileContainerView.CurrentRow.Cells("Filepath").Value.ToString) Then
-                        Diagnostics.Process.Start(Me.FileContainerView.CurrentRow.Cells("Filepath").Value.ToString)
+                    If System.IO.File.Exists(Me.FileContainerView.CurrentRow.Cells("FilePath").Value.ToString) Then
+                        Diagnostics.Process.Start(Me.FileContainerView.CurrentRow.Cells("FilePath").Value.ToString)
                     Else
                         MessageBox.Show("Selected File No More Exists on said location.", "Braribex PDF Defender", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
@@ -736,7 +736,7 @@ Public Class PDFDefender
         Dim reader As PdfReader = Nothing
         Dim stamper As PdfStamper = Nothing
         Dim watermark As Image = Nothing
-        Dim DirectoryContent As PdfContentByte = Nothing
+        Dim underContent As PdfContentByte = Nothing
         Dim Pagerect As Rectangle = Nothing
         Dim totalNoOfOriginalPages As Integer = 0
         Dim outputStream As IO.FileStream = Nothing
@@ -770,9 +770,9 @@ Public Class PDFDefender
 
             For p = 1 To totalNoOfOriginalPages
                 'Add image to page
-                DirectoryContent = stamper.GetUnderContent(p)
+                underContent = stamper.GetUnderContent(p)
                 ' GetUnderContent places the image behind the existing page content.
-                DirectoryContent.AddImage(watermark)
+                underContent.AddImage(watermark)
             Next
 
             stamper.Close()
@@ -789,7 +789,7 @@ Public Class PDFDefender
 
 #Region "Add Water Mark Text AlternatePage"
     Public Shared Function AddWatermarkText_AlternatePage(ByVal sourcePDF As String, ByVal watermarkText As String, Optional ByVal watermarkFont As BaseFont = Nothing, Optional ByVal watermarkFontSize As Single = 150.0F, Optional ByVal watermarkFontOpacity As Single = 0.3F, Optional ByVal watermarkRotation As Single = 45.0F) As IO.MemoryStream
-        Dim reader As PdfReader = Nothing
+        Dim blankPageReader As PdfReader = Nothing
         Dim outMemoryStream As New IO.MemoryStream
         Dim sourceReader As PdfReader = Nothing
         Dim stamper As PdfStamper = Nothing
@@ -809,7 +809,7 @@ Public Class PDFDefender
             stamper = New PdfStamper(sourceReader, outMemoryStream)
             ' This second reader supplies only the blank page used for even pages. It is separate
             ' from the source reader.
-            reader = New PdfReader(My.Resources.Blank_Page_PDFDefenderDemo)
+            blankPageReader = New PdfReader(My.Resources.Blank_Page_PDFDefenderDemo)
 
             If watermarkFont Is Nothing Then
                 watermarkFont = iTextSharp.text.pdf.BaseFont.CreateFont("Helvetica", "Cp1252", False)
@@ -839,7 +839,7 @@ Public Class PDFDefender
                     ' Even pages are replaced by page 1 of the blank demo PDF, so their original
                     ' content does not reach the output. With 5 pages, pages 1, 3 and 5 get the
                     ' text and pages 2 and 4 become the blank page.
-                    stamper.ReplacePage(reader, 1, i)
+                    stamper.ReplacePage(blankPageReader, 1, i)
                 End If
             Next
 
@@ -938,7 +938,7 @@ Public Class PDFDefender
         Dim retFlag As Boolean = False
 
         Dim countFiles As Integer = 0
-        Dim countPages As Integer = 0
+        Dim fileIndex As Integer = 0
         Dim currentFilename As String = [String].Empty
         Dim currentReader As PdfReader = Nothing
         Dim currentPageCount As Integer = 0
@@ -950,7 +950,7 @@ Public Class PDFDefender
         Dim rotation As Integer = 0
         Dim outputStream As IO.FileStream = Nothing
 
-        Dim Font8 As Font = FontFactory.GetFont("Helvetica", 12, Font.BOLD, BaseColor.BLUE)
+        Dim titleFont As Font = FontFactory.GetFont("Helvetica", 12, Font.BOLD, BaseColor.BLUE)
 
         Try
             countFiles = pdfFiles.Length
@@ -960,7 +960,7 @@ Public Class PDFDefender
 
                 ' Load the first document and retrieve page size,
                 ' number of pages, and filename information.
-                currentFilename = pdfFiles(countPages)
+                currentFilename = pdfFiles(fileIndex)
                 currentReader = New PdfReader(currentFilename)
                 currentPageCount = currentReader.NumberOfPages
 
@@ -986,7 +986,7 @@ Public Class PDFDefender
 
                 cb = writer.DirectContent
 
-                Do While countPages < countFiles
+                Do While fileIndex < countFiles
                     Dim pageCounter As Integer = 0
 
                     While pageCounter < currentPageCount
@@ -995,10 +995,9 @@ Public Class PDFDefender
                         doc.NewPage()
 
                         If pageCounter = 1 Then
-                            Dim title As New Paragraph(IO.Path.GetFileName(currentFilename).ToUpper(), Font8)
-                            ' countPages is the index of the current file, so chapters are
-                            ' numbered from 1 in file order.
-                            Dim ch As New Chapter(title, countPages + 1)
+                            Dim title As New Paragraph(IO.Path.GetFileName(currentFilename).ToUpper(), titleFont)
+                            ' Chapters are numbered from 1 in file order.
+                            Dim ch As New Chapter(title, fileIndex + 1)
                             doc.Add(ch)
                         End If
 
@@ -1018,13 +1017,13 @@ Public Class PDFDefender
                             cb.AddTemplate(page, 1.0F, 0, 0, 1.0F, 0, 0)
                         End If
                     End While
-                    countPages += 1
+                    fileIndex += 1
 
-                    If countPages < countFiles Then
+                    If fileIndex < countFiles Then
                         ' Read the next document in line, once the writer is done with this one.
                         writer.FreeReader(currentReader)
                         currentReader.Close()
-                        currentFilename = pdfFiles(countPages)
+                        currentFilename = pdfFiles(fileIndex)
                         currentReader = New PdfReader(currentFilename)
                         currentPageCount = currentReader.NumberOfPages
                     End If
@@ -1120,7 +1119,7 @@ Public Class PDFDefender
             If RowIndex <> -1 Then
 
                 If Me.OptSameSaveLocation.Checked Then
-                    Me.FileContainerView.Rows(RowIndex).Cells("Filepath").Value = outputPdf.Trim
+                    Me.FileContainerView.Rows(RowIndex).Cells("FilePath").Value = outputPdf.Trim
                     sResult = outputPdf.Trim
 
                 Else
@@ -1129,7 +1128,7 @@ Public Class PDFDefender
                     ' "D:\out\a_Restricted.pdf".
                     Dim seperator() As String = outputPdf.Split(IO.Path.DirectorySeparatorChar)
                     sResult = Me.txtFileSaveLocation.Text.Trim & "\" & seperator(seperator.Length - 1).ToString.Trim
-                    Me.FileContainerView.Rows(RowIndex).Cells("Filepath").Value = sResult
+                    Me.FileContainerView.Rows(RowIndex).Cells("FilePath").Value = sResult
 
                 End If
 
@@ -1225,7 +1224,7 @@ Public Class PDFDefender
 
         Catch ex As Exception
             If RowIndex <> -1 Then
-                Me.FileContainerView.Rows(RowIndex).Cells("Filepath").Value = InputFileName.Trim
+                Me.FileContainerView.Rows(RowIndex).Cells("FilePath").Value = InputFileName.Trim
             End If
             Throw ex
         Finally
