@@ -1063,7 +1063,7 @@ Public Class PDFDefender
             ' writing to the output file
             stamper = New PdfStamper(pdfReader, pdfOutputStream)
 
-            stamper.SetEncryption(True, PWD, PWD, 2052)
+            stamper.SetEncryption(True, PWD, PWD, PdfWriter.ALLOW_PRINTING)
             stamper.Close()
 
             Return True
@@ -1271,7 +1271,7 @@ Public Class PDFDefender
             Next
 
             If UnlockedFilesCount = 0 Then
-                MessageBox.Show("All Imported Files already Processed & in Locked State." & Chr(13) & Chr(10) & "Please Import More UnLocked PDF Files.", "Braribex PDF Defender", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("All Imported Files already Processed & in Locked State." & vbCrLf & "Please Import More UnLocked PDF Files.", "Braribex PDF Defender", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
 
