@@ -141,7 +141,7 @@ Public Class PDFDefender
                 End If
 
                 For i As Integer = 0 To ofd.FileNames.Length - 1
-                    filelist.Add(ofd.FileNames(i).ToString())
+                    filelist.Add(ofd.FileNames(i))
                 Next
 
             Else
@@ -221,7 +221,7 @@ Public Class PDFDefender
             If displayList.Count > 0 Then Apply_RowStyle()
 
 
-            If Not (splittedFilePath) Is Nothing Then
+            If splittedFilePath IsNot Nothing Then
                 Erase splittedFilePath
             End If
 
@@ -266,15 +266,12 @@ Public Class PDFDefender
             Dim FilesList As String() = System.IO.Directory.GetFiles(Foldername)
 
             For i As Integer = 0 To FilesList.Length - 1
-                filelist.Add(FilesList(i).ToString())
+                filelist.Add(FilesList(i))
             Next
 
             ' Subfolders are walked recursively, so a whole tree is imported. A failure anywhere
             ' aborts the whole import through fillFileList's Catch.
             For Each subFolder As String In System.IO.Directory.GetDirectories(Foldername)
-                Dim temp_folder As String = subFolder
-                Dim lastfolderindex As Integer = temp_folder.LastIndexOf("\")
-                Dim finalfoldername As String = temp_folder.Substring(lastfolderindex + 1)
                 ProcessFolder(subFolder)
             Next
 
@@ -614,7 +611,7 @@ Public Class PDFDefender
             Exit Sub
         End If
         Dim selectedfolderPar As New ArrayList()
-        selectedfolderPar.Add(ofolderd.SelectedPath.ToString())
+        selectedfolderPar.Add(ofolderd.SelectedPath)
         fillFileList(selectedfolderPar)
         selectedfolderPar = Nothing
     End Sub
@@ -688,8 +685,7 @@ Public Class PDFDefender
 
     Private Sub FileContainerView_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles FileContainerView.CellContentClick
         Try
-            Dim ColumnId As Integer = e.ColumnIndex
-            Select Case ColumnId
+            Select Case e.ColumnIndex
                 ' Column 0 is the OpenFile button column. Reordering the grid columns changes
                 ' which click opens the file.
                 Case 0
@@ -939,7 +935,7 @@ Public Class PDFDefender
 
         Dim countFiles As Integer = 0
         Dim fileIndex As Integer = 0
-        Dim currentFilename As String = [String].Empty
+        Dim currentFilename As String = String.Empty
         Dim currentReader As PdfReader = Nothing
         Dim currentPageCount As Integer = 0
 
@@ -1091,7 +1087,7 @@ Public Class PDFDefender
 #End Region
 
 #Region "Set Security Passwords"
-    Sub SetSecurityPasswords(ByVal InputStream As IO.MemoryStream, ByVal outputPdf As String, ByVal userPassword As [String], ByVal ownerPassword As [String], ByVal RowIndex As Integer, ByVal InputFileName As String)
+    Sub SetSecurityPasswords(ByVal InputStream As IO.MemoryStream, ByVal outputPdf As String, ByVal userPassword As String, ByVal ownerPassword As String, ByVal RowIndex As Integer, ByVal InputFileName As String)
 
         Dim fos As IO.FileStream = Nothing
         Dim reader As PdfReader = Nothing
@@ -1127,7 +1123,7 @@ Public Class PDFDefender
                     ' example, "C:\in\a_Restricted.pdf" with folder "D:\out" gives
                     ' "D:\out\a_Restricted.pdf".
                     Dim seperator() As String = outputPdf.Split(IO.Path.DirectorySeparatorChar)
-                    sResult = Me.txtFileSaveLocation.Text.Trim & "\" & seperator(seperator.Length - 1).ToString.Trim
+                    sResult = Me.txtFileSaveLocation.Text.Trim & "\" & seperator(seperator.Length - 1).Trim
                     Me.FileContainerView.Rows(RowIndex).Cells("FilePath").Value = sResult
 
                 End If
@@ -1315,10 +1311,9 @@ Public Class PDFDefender
                 ' Only rows whose status is exactly UnLocked are processed. Locked rows and rows
                 ' already marked Error are skipped on later runs.
                 If FileContainerView.Rows(i).Cells("Status").Value.ToString.ToLower.Trim = statusUnLocked.ToLower.Trim Then
-                    Dim newData As New IO.MemoryStream
-                    ' newData starts as Nothing. If watermarking throws, the exception is kept
-                    ' and thrown again below, so the row is marked Error with its message.
-                    newData = Nothing
+                    Dim newData As IO.MemoryStream = Nothing
+                    ' If watermarking throws, the exception is kept and thrown again below, so
+                    ' the row is marked Error with its message.
                     Dim watermarkError As Exception = Nothing
                     Try
                         ' The path is trimmed before use. The same trimmed form
@@ -1341,7 +1336,7 @@ Public Class PDFDefender
                         If ChkDateStamp.Checked = True Then
                             ' Month and day are padded to two digits. The year is written
                             ' unpadded.
-                            sTimeStampInFilePath = "_" + DateTime.Now.Month.ToString("00") + DateTime.Now.Day.ToString("00") + DateTime.Now.Year.ToString.Trim
+                            sTimeStampInFilePath = "_" + DateTime.Now.Month.ToString("00") + DateTime.Now.Day.ToString("00") + DateTime.Now.Year.ToString
                         End If
 
                         If ChkTimeStamp.Checked = True Then
@@ -1391,7 +1386,7 @@ Public Class PDFDefender
                                 deleteFile(sOutputFilepath)
                             Else
                                 Dim seperator() As String = sOutputFilepath.Split(IO.Path.DirectorySeparatorChar)
-                                deleteFile(Me.txtFileSaveLocation.Text.Trim & "\" & seperator(seperator.Length - 1).ToString.Trim)
+                                deleteFile(Me.txtFileSaveLocation.Text.Trim & "\" & seperator(seperator.Length - 1).Trim)
                             End If
                         End Try
 
@@ -1707,7 +1702,7 @@ Public Class PDFDefender
                 Me.OptSameSaveLocation.Checked = True
                 Exit Sub
             End If
-            Me.txtFileSaveLocation.Text = sfolderd.SelectedPath.ToString
+            Me.txtFileSaveLocation.Text = sfolderd.SelectedPath
         End If
 
     End Sub
